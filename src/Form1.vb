@@ -46,6 +46,7 @@ REM Loading necessary things
         Dim percentage As Double = bytesIn / totalBytes * 100
 
         REM The progress bar thing
+        ProgressBar1.Show()
         ProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
 
@@ -176,11 +177,11 @@ REM More folder explorer
         AddHandler client.DownloadProgressChanged, AddressOf client_ProgressChanged
         client.DownloadFileAsync(New Uri("https://files.example/launcher/ijl15.dll"), My.Settings.FolderLoc + "/ijl15.dll")
         Dim LEN As New WebClient()
-        LEN.DownloadFileAsync(New Uri("https://files.example/launcher/ijl15.dll"), My.Settings.FolderLoc + "/LEN.dll")
+        LEN.DownloadFileAsync(New Uri("https://files.example/launcher/LEN.dll"), My.Settings.FolderLoc + "/LEN.dll")
         Dim LENiniv As New WebClient()
-        LENiniv.DownloadFileAsync(New Uri("https://files.example/launcher/ijl15.dll"), My.Settings.FolderLoc + "/LEN.ini")
+        LENiniv.DownloadFileAsync(New Uri("https://files.example/launcher/LEN.ini"), My.Settings.FolderLoc + "/LEN.ini")
         Dim LLauncher As New WebClient()
-        LLauncher.DownloadFileAsync(New Uri("https://files.example/launcher/ijl15.dll"), My.Settings.FolderLoc + "/RendaTo.exe")
+        LLauncher.DownloadFileAsync(New Uri("https://files.example/launcher/RendaTo.exe"), My.Settings.FolderLoc + "/RendaTo.exe")
     End Sub
 
     REM MouseHover
