@@ -43,7 +43,7 @@ REM Loading necessary things
 
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
-        Dim percentage As Double = bytesIn / totalBytes * 100
+        Dim percentage As Double = If(totalBytes > 0, bytesIn / totalBytes * 100, 0)
 
         REM The progress bar thing
         ProgressBar1.Show()
@@ -113,9 +113,11 @@ REM More folder explorer
 
             Else
 
-                REM Shows download pictureboxes
+                REM Shows download pictureboxes and hides the launch ones
                 PictureBox5.Show()
                 TextBox3.Hide()
+                PictureBox4.Hide()
+                Label1.Hide()
 
             End If
 
