@@ -131,7 +131,7 @@ REM More folder explorer
     End Sub
 
     REM Changes the textbox when the mouse hovers the button
-    Private Sub Button2right(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.MouseHover
+    Private Sub Button2_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.MouseHover
         TextBox1.Text = My.Settings.FolderLoc
 
         REM Makes the button flat apperence stuff again
@@ -150,7 +150,7 @@ REM More folder explorer
     End Sub
 
     REM When the mouse leaves the button
-    Private Sub Button2off(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.MouseLeave
+    Private Sub Button2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.MouseLeave
         TextBox1.Text = "Manually select your folder if it appears RED"
         If Button2.FlatAppearance.BorderColor = Color.Lime Then
         TextBox1.Text = "MapleStory is located! Have fun!"
@@ -187,7 +187,7 @@ REM More folder explorer
     End Sub
 
     REM MouseHover
-    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseHover
+    Private Sub PictureBox3_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseHover
 
         REM If there are no new updates and the launcher is found, the pictureboxes show.
         If Button1.Text = "No New Updates!" AndAlso FileFolderExists((My.Settings.FolderLoc + "/RendaTo.exe")) Then
