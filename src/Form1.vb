@@ -55,23 +55,23 @@ REM Loading necessary things
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim client As New WebClient()
         REM Downloads the latest version name
-        Dim Encoder As String = client.DownloadString("https://files.example/launcher/Uptodate.txt")
+        Dim latestVersion As String = client.DownloadString("https://files.example/launcher/Uptodate.txt")
         REM Puts it in the text
-        Me.Text = Encoder
+        Me.Text = latestVersion
 
 
         REM If latest version is not the same as in the downloaded text file.
         If My.Settings.Version <> Text Then
 
             REM Downloads and adds to progress bar thingy
-            Dim client2 As New WebClient()
-            AddHandler client2.DownloadProgressChanged, AddressOf client_ProgressChanged
+            Dim patchClient As New WebClient()
+            AddHandler patchClient.DownloadProgressChanged, AddressOf client_ProgressChanged
 
             REM Changes the button text
             Button1.Text = "Go to your folder"
 
             REM Actually downloads the patch file
-            client2.DownloadFileAsync(New Uri("https://files.example/launcher/" + Text + ".exe"), My.Settings.FolderLoc + "/RendaTo Patch.exe")
+            patchClient.DownloadFileAsync(New Uri("https://files.example/launcher/" + Text + ".exe"), My.Settings.FolderLoc + "/RendaTo Patch.exe")
 
 
         End If
@@ -93,11 +93,8 @@ REM Folder explorer
 REM More folder explorer
         If (fbd.ShowDialog(Me) = Windows.Forms.DialogResult.OK) Then
 
-            REM Button did something
-            Dim selectedFoldr As String = fbd.SelectedPath
-
             REM Saves the folder that they selected
-            My.Settings.FolderLoc = selectedFoldr
+            My.Settings.FolderLoc = fbd.SelectedPath
 
             REM Says file location on the textbox
             TextBox1.Text = My.Settings.FolderLoc
@@ -178,12 +175,12 @@ REM More folder explorer
         Dim client As New WebClient()
         AddHandler client.DownloadProgressChanged, AddressOf client_ProgressChanged
         client.DownloadFileAsync(New Uri("https://files.example/launcher/ijl15.dll"), My.Settings.FolderLoc + "/ijl15.dll")
-        Dim LEN As New WebClient()
-        LEN.DownloadFileAsync(New Uri("https://files.example/launcher/LEN.dll"), My.Settings.FolderLoc + "/LEN.dll")
-        Dim LENiniv As New WebClient()
-        LENiniv.DownloadFileAsync(New Uri("https://files.example/launcher/LEN.ini"), My.Settings.FolderLoc + "/LEN.ini")
-        Dim LLauncher As New WebClient()
-        LLauncher.DownloadFileAsync(New Uri("https://files.example/launcher/RendaTo.exe"), My.Settings.FolderLoc + "/RendaTo.exe")
+        Dim lenDllClient As New WebClient()
+        lenDllClient.DownloadFileAsync(New Uri("https://files.example/launcher/LEN.dll"), My.Settings.FolderLoc + "/LEN.dll")
+        Dim lenIniClient As New WebClient()
+        lenIniClient.DownloadFileAsync(New Uri("https://files.example/launcher/LEN.ini"), My.Settings.FolderLoc + "/LEN.ini")
+        Dim launcherClient As New WebClient()
+        launcherClient.DownloadFileAsync(New Uri("https://files.example/launcher/RendaTo.exe"), My.Settings.FolderLoc + "/RendaTo.exe")
     End Sub
 
     REM MouseHover
