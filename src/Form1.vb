@@ -28,7 +28,7 @@ REM Loading necessary things
         WebBrowser1.Navigate("Http://news.example/")
 
         REM Checking file location and renaming
-        If FileFolderExists((My.Settings.FolderLoc & "/RendaTo.exe")) Then
+        If FileFolderExists(My.Settings.FolderLoc & "/RendaTo.exe") Then
             Button2.FlatAppearance.BorderColor = Color.Lime
             TextBox1.Text = "MapleStory is located! Have fun!"
             PictureBox4.Show()
@@ -41,13 +41,13 @@ REM Loading necessary things
     Private Sub client_ProgressChanged(ByVal sender As Object, ByVal e As  _
      DownloadProgressChangedEventArgs)
 
-        Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
-        Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
+        Dim bytesIn As Double = e.BytesReceived
+        Dim totalBytes As Double = e.TotalBytesToReceive
         Dim percentage As Double = If(totalBytes > 0, bytesIn / totalBytes * 100, 0)
 
         REM The progress bar thing
         ProgressBar1.Show()
-        ProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        ProgressBar1.Value = CInt(Math.Truncate(percentage))
     End Sub
 
 
@@ -100,7 +100,7 @@ REM More folder explorer
             TextBox1.Text = My.Settings.FolderLoc
 
             REM Checks if the launcher is in the selected folder
-            If FileFolderExists((My.Settings.FolderLoc + "/RendaTo.exe")) Then
+            If FileFolderExists(My.Settings.FolderLoc + "/RendaTo.exe") Then
 
                 REM Hides download pictureboxes and shows the other picturxboxes
                 PictureBox5.Hide()
@@ -121,7 +121,7 @@ REM More folder explorer
         End If
 
         REM Makes the button flat apperence stuff
-        If FileFolderExists((My.Settings.FolderLoc + "/MapleStory.exe")) Then
+        If FileFolderExists(My.Settings.FolderLoc + "/MapleStory.exe") Then
             Button2.FlatAppearance.BorderColor = Color.Lime
         End If
 
@@ -132,12 +132,12 @@ REM More folder explorer
         TextBox1.Text = My.Settings.FolderLoc
 
         REM Makes the button flat apperence stuff again
-        If FileFolderExists((My.Settings.FolderLoc + "/MapleStory.exe")) Then
+        If FileFolderExists(My.Settings.FolderLoc + "/MapleStory.exe") Then
             Button2.FlatAppearance.BorderColor = Color.Lime
         End If
 
         REM Checks if the launcher is in the selected folder
-        If FileFolderExists((My.Settings.FolderLoc + "/RendaTo.exe")) Then
+        If FileFolderExists(My.Settings.FolderLoc + "/RendaTo.exe") Then
 
             REM Hides download pictureboxes
             PictureBox5.Hide()
@@ -187,7 +187,7 @@ REM More folder explorer
     Private Sub PictureBox3_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.MouseHover
 
         REM If there are no new updates and the launcher is found, the pictureboxes show.
-        If Button1.Text = "No New Updates!" AndAlso FileFolderExists((My.Settings.FolderLoc + "/RendaTo.exe")) Then
+        If Button1.Text = "No New Updates!" AndAlso FileFolderExists(My.Settings.FolderLoc + "/RendaTo.exe") Then
             PictureBox4.Show()
             Label1.Show()
         End If
